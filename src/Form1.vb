@@ -174,7 +174,7 @@ Public Class Form1
     Private Function XmlDocFromFile(ByVal DPFE As String) As XmlDocument
         Dim myXmlDoc As New XmlDocument
         myXmlDoc.XmlResolver = Nothing
-        myXmlDoc.Load(label_XmlInDPFE.Text)
+        myXmlDoc.Load(DPFE)
         Return myXmlDoc
     End Function
 
@@ -201,7 +201,7 @@ Public Class Form1
             newRow("LevelWithinParent") = LevelWithinParent.ToString()
             newRow("TopParentIs") = TopParentIs.ToString
             '
-            CurrentNodeName = System.Web.HttpUtility.HtmlDecode(XMLNodeC.Attributes("name").Value.ToString())
+            CurrentNodeName = XMLNodeC.Attributes("name").Value.ToString()
             newRow("name") = CurrentNodeName
             '
             gKey = System.Guid.NewGuid.ToString()
@@ -299,7 +299,7 @@ Public Class Form1
         Button1.Enabled = False
 
         ' XmlDoc2bDS replaces bDS with a new DataSet every call.
-        Dim myXmlDoc As XmlDocument = XmlDocFromFile(label_XmlOutDPFE.Text)
+        Dim myXmlDoc As XmlDocument = XmlDocFromFile(label_XmlInDPFE.Text)
         XmlDoc2bDS(myXmlDoc)
         UltraGrid1.DataSource = bDS
         UltraGrid1.DataBind()
