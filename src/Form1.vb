@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Text
 Imports System.Xml
-Imports System.Web
 
 Public Class Form1
     Dim sbX As New StringBuilder
