@@ -128,12 +128,11 @@ Public Class Form1
         ' Numbers the top-level nodes from 1, and every descendant carries its top node's number.
         Dim TopParentIs As Integer = 1
 
-        Dim CurrentNodeName_gKey As String, pgKey As String
+        Dim pgKey As String
 
         'Now rip thru remain XMLdoc all Levels
         For Each XMLNodeP As XmlNode In XMLDoc.DocumentElement.ChildNodes
-            CurrentNodeName_gKey = System.Guid.NewGuid.ToString()
-            pgKey = CurrentNodeName_gKey
+            pgKey = System.Guid.NewGuid.ToString()
             Dim dtKey As String = "0"
             Dim newRow As DataRow = bDS.Tables(dtKey).NewRow
             ' Every child of the root must be an element with a "name" attribute; a comment node
@@ -184,7 +183,7 @@ Public Class Form1
         '     an ARBITRARY # DESCENDANT-children, AT THE _NEXT_LEVEL DOWN_,
         '     of a CORRESPONDING replica XmlDoc.DataTable.
 
-        Dim CurrentNodeName As String, gKey As String
+        Dim gKey As String
         Dim dtKey As String
 
         If Not XMLNodeP.HasChildNodes Then
@@ -200,8 +199,7 @@ Public Class Form1
             newRow("LevelWithinParent") = LevelWithinParent.ToString()
             newRow("TopParentIs") = TopParentIs.ToString
             '
-            CurrentNodeName = XMLNodeC.Attributes("name").Value.ToString()
-            newRow("name") = CurrentNodeName
+            newRow("name") = XMLNodeC.Attributes("name").Value.ToString()
             '
             gKey = System.Guid.NewGuid.ToString()
 
