@@ -142,7 +142,7 @@ Public Class Form1
             newRow("LevelWithinParent") = "0"
             ' Top-level rows have no parent, so gkey stays empty and only pgkey is set.
             newRow("pgkey") = pgKey
-            bDS.Tables("0").Rows.Add(newRow)
+            bDS.Tables(dtKey).Rows.Add(newRow)
 
             'Direct Frame XmlNode Parent HasChildren?
             If XMLNodeP.ChildNodes.Count > 0 Then
