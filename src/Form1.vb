@@ -256,8 +256,8 @@ Public Class Form1
 
             If ugRow.HasChild Then
                 sbX.Append(" >" & vbCrLf)
-                Dim ugRowP As Infragistics.Win.UltraWinGrid.UltraGridRow = ugRow.GetChild(Infragistics.Win.UltraWinGrid.ChildRow.First)   ' taking 1st chield
-                Ug2Xml_RowProcess(ugRowP, TabsDeep + 1)
+                Dim ugRowC As Infragistics.Win.UltraWinGrid.UltraGridRow = ugRow.GetChild(Infragistics.Win.UltraWinGrid.ChildRow.First)   ' taking 1st chield
+                Ug2Xml_RowProcess(ugRowC, TabsDeep + 1)
 
                 'only here its <Node></Node>node closing...
                 sbX.Append(StrDup(TabsDeep * 4, " "))
